@@ -740,6 +740,26 @@ Public Class PharmacyStore_IndentAuthorization2
 
         End Try
     End Function
+    <System.Web.Services.WebMethod(EnableSession:=True)> _
+    Public Shared Function LoadItems(ByVal prefix As String, ByVal incslno As String) As List(Of Dictionary(Of String, String))
+        Return TableRows(New IndentPreparationBLL().GetItemsForLookup(prefix, System.Web.HttpContext.Current.Session("StoreCounter"), incslno))
+    End Function
+
+    <System.Web.Services.WebMethod()> _
+    Public Shared Function LoadSuppliers(ByVal prefix As String) As List(Of Dictionary(Of String, String))
+        Return TableRows(New IndentPreparationBLL().GetSuppliers(prefix))
+    End Function
+
+    <System.Web.Services.WebMethod()> _
+    Public Shared Function LoadAuthorities(ByVal prefix As String) As List(Of Dictionary(Of String, String))
+        Return TableRows(New IndentAuthorizeBLL().GetAuthorities(prefix))
+    End Function
+
+    ' The lookups answer each row as its column names and texts.
+    Private Shared Function TableRows(ByVal dt As DataTable) As List(Of Dictionary(Of String, String))
+        Return dt.Rows.Cast(Of DataRow)().Select(Function(r) dt.Columns.Cast(Of DataColumn)().ToDictionary(Function(c) c.ColumnName, Function(c) Convert.ToString(r(c)))).ToList()
+    End Function
+
     Private Sub disabletext()
 
 

@@ -334,9 +334,8 @@ Namespace ASP
             ' testing it should trim first.
             input.Value = " "
             CType(input, IAttributeAccessor).SetAttribute("autofill", "off")
-            ' Browsers do not post back disabled inputs, so the server-side Value stays at its
-            ' initial single space. Client edits to this field never reach the server.
-            input.Disabled = True
+            ' Enabled, so that the indent the script puts here (the one whose lines are shown) is
+            ' posted back and a line added in the footer belongs to it.
             Return input
         End Function
 
@@ -350,9 +349,7 @@ Namespace ASP
             CType(input, IAttributeAccessor).SetAttribute("style", "width: 70%; text-align: left;")
             input.Value = " "
             CType(input, IAttributeAccessor).SetAttribute("autofill", "off")
-            ' Disabled for the same reason as txtIndno: whatever script puts here is shown to the
-            ' user but is not posted back.
-            input.Disabled = True
+            ' Posted back like txtIndno: the shown indent's number goes with an added line.
             Return input
         End Function
 

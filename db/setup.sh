@@ -1,0 +1,1 @@
+echo no db yet
