@@ -1,6 +1,7 @@
 #!/usr/bin/env python3
 # Checks the page's string resource (src/Resources/IndentAuthorize2.txt) against the slice table of
-# JOBS.md: UTF-8, 32,895 bytes, and each slice, padded with white space, begins and ends with what
+# JOBS.md: 32,895 bytes of ASCII (the generated code reads every slice with fAsciiOnly = True, so
+# write other characters as escapes: \u00ab in script, &laquo; in HTML), and each slice, padded with white space, begins and ends with what
 # the generated code (src/ASP/*.vb) expects around it. Run: python3 build/check_string_resource.py
 import sys
 
@@ -25,6 +26,7 @@ SLICES = [
 
 data = open(sys.argv[1] if len(sys.argv) > 1 else 'src/Resources/IndentAuthorize2.txt', 'rb').read()
 errors = [] if len(data) == 32895 else ['%d bytes, not 32,895' % len(data)]
+errors += ['byte %d is not ASCII' % i for i, b in enumerate(data) if b > 127][:5]
 end = 0
 for offset, size, start, finish in SLICES:
     if offset != end:
@@ -33,7 +35,7 @@ for offset, size, start, finish in SLICES:
     try:
         text = data[offset:end].decode('utf-8')
     except UnicodeDecodeError as e:
-        errors.append('slice %d: not UTF-8 on its own (%s)' % (offset, e))
+        errors.append('slice %d: not UTF-8 (%s)' % (offset, e))
         continue
     if not (text.startswith(start[1:]) if start[0] == '=' else text.lstrip().startswith(start)):
         errors.append('slice %d does not begin with %r' % (offset, start))
