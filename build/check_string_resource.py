@@ -1,8 +1,9 @@
 #!/usr/bin/env python3
 # Checks the page's string resource (src/Resources/IndentAuthorize2.txt) against the slice table of
 # JOBS.md: 32,895 bytes of ASCII (the generated code reads every slice with fAsciiOnly = True, so
-# write other characters as escapes: \u00ab in script, &laquo; in HTML), and each slice, padded with white space, begins and ends with what
-# the generated code (src/ASP/*.vb) expects around it. Run: python3 build/check_string_resource.py
+# write other characters as escapes: \u00ab in script, &laquo; in HTML), and each slice, padded
+# with white space, begins and ends with what the generated code (src/ASP/*.vb) expects around it.
+# Run from the repository root: python3 build/check_string_resource.py
 import sys
 
 # offset, size, starts with (after white space; '=' first: exactly), ends with (before the padding;
