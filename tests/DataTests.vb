@@ -2,7 +2,7 @@
 Public Class DataTests
 
     Public Sub New()
-        SignIn()
+        SignInSession()
     End Sub
 
     Private ReadOnly Yesterday As Date = Date.Today.AddDays(-1)

@@ -2,7 +2,7 @@
 Public Class LoadAjaxTests
 
     Public Sub New()
-        SignIn()
+        SignInSession()
     End Sub
 
     Private Shared Function Ajax(ByVal item As String, ByVal supplier As String, ByVal qty As String) As Dictionary(Of String, String)

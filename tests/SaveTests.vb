@@ -2,7 +2,7 @@
 Public Class SaveTests
 
     Public Sub New()
-        SignIn()
+        SignInSession()
     End Sub
 
     Private Shared Function Line(ByVal slno As String, ByVal item As String, ByVal supplier As String, ByVal qty As String, ByVal rate As String,

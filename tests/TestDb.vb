@@ -15,7 +15,7 @@ Public Module TestDb
     ''' <summary>Makes the current request a signed-in one (user US1, hospital HO1, store ST1). Every test class
     ''' calls it first: once System.Web is loaded, Mono reads the settings (the connection string) only from
     ''' a hosted site's web.config, so the test folder (where App.config is copied as Web.config) is made one.</summary>
-    Public Sub SignIn()
+    Public Sub SignInSession()
         AppDomain.CurrentDomain.SetData(".appPath", AppDomain.CurrentDomain.BaseDirectory)
         AppDomain.CurrentDomain.SetData(".appVPath", "/")
         AppDomain.CurrentDomain.SetData(".:!MonoAspNetHostedApp!:.", "yes")
