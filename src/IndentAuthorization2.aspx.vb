@@ -764,7 +764,8 @@ Public Class PharmacyStore_IndentAuthorization2
 
 
         Dim Ritems1 As Control = RptAddItems.Controls(RptAddItems.Controls.Count - 1).Controls(0)
-        DirectCast(Ritems1.FindControl("imgAdd"), Image).Visible = False
+        ' OK stays for adding a line while a pending indent's lines are shown.
+        DirectCast(Ritems1.FindControl("imgAdd"), Image).Visible = (hdnindno.Value <> "" And hdnmark.Value <> "Y")
 
         Ritems1 = Nothing
     End Sub

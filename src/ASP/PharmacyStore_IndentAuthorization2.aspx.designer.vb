@@ -75,7 +75,7 @@ Partial Public Class pharmacystore_indentauthorize2_aspx
         Dim target As System.Web.UI.HtmlControls.HtmlTableCell = CType(sender, System.Web.UI.HtmlControls.HtmlTableCell)
         Container = CType(target.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
         target.Attributes("title") = System.Convert.ToString(Container.DataItem("INC_REMARK"), System.Globalization.CultureInfo.CurrentCulture)
-        target.Attributes("data-indno") = System.Convert.ToString(Container.DataItem("INC_MARK"), System.Globalization.CultureInfo.CurrentCulture)
+        target.Attributes("data-indno") = System.Convert.ToString(Container.DataItem("INC_SLNO"), System.Globalization.CultureInfo.CurrentCulture)
         target.Attributes("data-mark") = System.Convert.ToString(Container.DataItem("INC_MARK"), System.Globalization.CultureInfo.CurrentCulture)
     End Sub
 

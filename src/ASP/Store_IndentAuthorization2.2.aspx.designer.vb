@@ -272,7 +272,8 @@ Partial Public Class pharmacystore_indentauthorize2_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 90%;" & vbCrLf & "                                            text-align: right")
         ctrl.Value = ""
         CType(ctrl, IAttributeAccessor).SetAttribute("autofill", "off")
-        ctrl.Disabled = True
+        ' Read-only rather than disabled, so that what the script fills in is posted with OK.
+        CType(ctrl, IAttributeAccessor).SetAttribute("readonly", "readonly")
         Return ctrl
     End Function
 
@@ -327,7 +328,8 @@ Partial Public Class pharmacystore_indentauthorize2_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 90%;" & vbCrLf & "                                            text-align: right")
         ctrl.Value = ""
         CType(ctrl, IAttributeAccessor).SetAttribute("autofill", "off")
-        ctrl.Disabled = True
+        ' Read-only rather than disabled, so that what the script fills in is posted with OK.
+        CType(ctrl, IAttributeAccessor).SetAttribute("readonly", "readonly")
         Return ctrl
     End Function
 
