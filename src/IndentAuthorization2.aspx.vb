@@ -349,7 +349,7 @@ Public Class PharmacyStore_IndentAuthorization2
                 Case "AddRow"
 
                     Dim Ritems1 As Control = RptAddItems.Controls(RptAddItems.Controls.Count - 1).Controls(0)
-                    If (DirectCast(Ritems1.FindControl("TxtItem"), HtmlInputText).Value = "") = True Then
+                    If (DirectCast(Ritems1.FindControl("TxtItem"), HtmlInputText).Value.Trim = "") = True Then
                         objGenFun.RunScript(Me, "ShowError('Warning','Item Name cannot be blank');", False)
                         ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
                         DirectCast(Ritems1.FindControl("TxtItem"), HtmlInputText).Focus()
