@@ -740,6 +740,7 @@ Public Class PharmacyStore_IndentAuthorization2
 
         End Try
     End Function
+
     <System.Web.Services.WebMethod(EnableSession:=True)> _
     Public Shared Function LoadItems(ByVal prefix As String, ByVal incslno As String) As List(Of Dictionary(Of String, String))
         Return TableRows(New IndentPreparationBLL().GetItemsForLookup(prefix, System.Web.HttpContext.Current.Session("StoreCounter"), incslno))
