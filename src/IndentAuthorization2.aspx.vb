@@ -632,6 +632,10 @@ Public Class PharmacyStore_IndentAuthorization2
                 Case "ClearTxt"
 
                     Dim Ritems2 As Control = RptAddItems.Controls(RptAddItems.Controls.Count - 1).Controls(0)
+                    ' leave edit mode, so that OK adds the next item as a new line
+                    hdnMode.Value = "0"
+                    DirectCast(Ritems2.FindControl("footerslno"), HtmlInputHidden).Value = ""
+                    DirectCast(Ritems2.FindControl("TxtItem"), HtmlInputText).Disabled = False
                     DirectCast(Ritems2.FindControl("TxtItem"), HtmlInputText).Value = ""
                     DirectCast(Ritems2.FindControl("TxtItemhidden"), HtmlInputHidden).Value = ""
 

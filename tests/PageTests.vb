@@ -29,6 +29,7 @@ Public Class PageTests
         Assert.Equal({"--Select--", "Injections", "Syrups", "Tablets"}, Regex.Matches(site.Html, "<option[^>]*>([^<]*)<").Cast(Of Match).Select(Function(m) m.Groups(1).Value))
         Assert.Equal({"IND/101", "IND/103", "IND/102", "IND/104"}, site.Values("innohidden"))
         Assert.Equal({"Medical Superintendent", "Chief Pharmacist", "", ""}, site.Values("authoritytxt"))
+        Assert.Contains("title=""Weekly ward stock"" data-indno=""101""", site.Html)
         ' Only the pending indents have a tick box; each state has its colour.
         Assert.Equal({site.RowOf("IND/102") & "closechk", site.RowOf("IND/104") & "closechk"},
                      Regex.Matches(site.Html, "name=""([^""]+closechk)""").Cast(Of Match).Select(Function(m) m.Groups(1).Value))
@@ -100,6 +101,10 @@ Public Class PageTests
         site.ClickImage("ctl01_ImageButton1")
         site.ClickImage("ImageButton4")
         Assert.Equal({"", "", ""}, {site.Values("_TxtItem")(0), site.Values("_TxtItemhidden")(0), site.Values("_TxtQty")(0)})
+        ' Clear leaves edit mode: the item box opens again and OK adds a new line rather than writing over the edited one.
+        Assert.DoesNotMatch("id=""[^""]*_TxtItem""[^>]*disabled=", site.Html)
+        site.ClickImage("imgAdd", "_TxtItem", "Pantoprazole 40mg Tab", "_TxtItemhidden", "IT006", "_txtSupplierhidden", "SU2", "_TxtQty", "20", "_TxtRate", "4.25", "_txtIndno", "104")
+        Assert.Equal({"IT001", "IT002", "IT005", "IT006"}, site.Values("TxtItembindhidden"))
     End Sub
 
     <Fact>
