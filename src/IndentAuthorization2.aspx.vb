@@ -452,12 +452,12 @@ Public Class PharmacyStore_IndentAuthorization2
                     rs("CMC_DESC") = DirectCast(Ritems4.FindControl("txtComb"), HtmlInputText).Value
                     rs("MFC_DESC") = DirectCast(Ritems4.FindControl("txtManuf"), HtmlInputText).Value
                     rs("DOC_NAME") = DirectCast(Ritems4.FindControl("txtdocname"), HtmlInputText).Value
-                    rs("Value") = DirectCast(Ritems4.FindControl("TxtValue"), HtmlInputText).Value
+                    rs("Value") = Val(DirectCast(Ritems4.FindControl("TxtValue"), HtmlInputText).Value)
                     rs("Free_qty") = DirectCast(Ritems4.FindControl("TxtFQty"), HtmlInputText).Value
                     rs("ITN_STRIP") = DirectCast(Ritems4.FindControl("hiditnstrip"), HtmlInputHidden).Value
                     rs("countnos") = DirectCast(Ritems4.FindControl("hdncount"), HtmlInputHidden).Value
                     rs("INC_MARK") = DirectCast(Ritems4.FindControl("hdnincmarks"), HtmlInputHidden).Value
-                    rs("Itn_Prate") = DirectCast(Ritems4.FindControl("TxtRate"), HtmlInputText).Value
+                    rs("Itn_Prate") = Val(DirectCast(Ritems4.FindControl("TxtRate"), HtmlInputText).Value)
                     rs("saleqty") = DirectCast(Ritems4.FindControl("TxtSales"), HtmlInputText).Value
                     rs("DO_CODE") = DirectCast(Ritems4.FindControl("hiddocode"), HtmlInputHidden).Value
                     rs("INC_SLNO") = DirectCast(Ritems4.FindControl("txtindno"), HtmlInputText).Value

@@ -81,7 +81,8 @@ Public Class PageTests
         Assert.Contains("ShowError('Warning','Item Name cannot be blank')", site.ClickImage("imgAdd", "_TxtQty", "5"))
         Assert.Contains("ShowError('Warning','Quantity cannot be blank')", site.ClickImage("imgAdd", "_TxtItem", "Pantoprazole 40mg Tab", "_TxtItemhidden", "IT006", "_TxtQty", "0"))
         Assert.Contains("ShowError('Warning','Item duplicate ')", site.ClickImage("imgAdd", "_TxtItem", "Paracetamol 500mg Tab", "_TxtItemhidden", "IT001", "_TxtQty", "5"))
-        site.ClickImage("imgAdd", "_TxtItem", "Pantoprazole 40mg Tab", "_TxtItemhidden", "IT006", "_txtSupplierhidden", "SU2", "_TxtQty", "20", "_txtValue", "85.00", "_txtIndno", "104")
+        ' Rate and Value may be left blank (no offer gives a rate for the quantity).
+        Assert.DoesNotContain("Failed to Add/Edit items", site.ClickImage("imgAdd", "_TxtItem", "Pantoprazole 40mg Tab", "_TxtItemhidden", "IT006", "_txtSupplierhidden", "SU2", "_TxtQty", "20", "_txtIndno", "104"))
         Assert.Equal({"IT001", "IT002", "IT005", "IT006"}, site.Values("TxtItembindhidden"))
         Assert.Equal("104", site.Values("txtindnobind").Last())
     End Sub
