@@ -117,7 +117,7 @@ Public Class PharmacyStore_IndentAuthorization2
                 For k As Int32 = 0 To consdt.Rows.Count - 1
                     If consdt.Rows(k).Item("IT_CODE") = conshidden.Value Then
                         Dim cons As String
-                        If consmtntxt.Value = "0" Then
+                        If Val(consmtntxt.Value) = 0 Then
                             cons = 1
                         Else
                             cons = consmtntxt.Value
@@ -615,6 +615,7 @@ Public Class PharmacyStore_IndentAuthorization2
                             rs("Removed") = DirectCast(Ritems4.Items(VSL1).FindControl("hidRemoved"), HtmlInputHidden).Value
                         End If
                         If DirectCast(Ritems4.Items(VSL1).FindControl("hidRemoved"), HtmlInputHidden).Value <> "1" Then
+                            SlCount += 1
                         Else
                             SlCount = SlCount - 1
                         End If
@@ -738,6 +739,8 @@ Public Class PharmacyStore_IndentAuthorization2
             Return StrData
 
         Catch ex As Exception
+            Dim objGen As New GenFunction
+            objGen.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
             StrData.Add("rate", 0)
             Return StrData
         Finally
