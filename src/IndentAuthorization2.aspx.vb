@@ -272,6 +272,7 @@ Public Class PharmacyStore_IndentAuthorization2
             Dt = BLLObj.GetIndentPreparationDetailsForAuth(hdnindno.Value, hdnmark.Value, "")
             RptAddItems.DataSource = Dt
             RptAddItems.DataBind()
+            hdnMode.Value = "0"
             ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
             disabletext()
 
@@ -625,9 +626,10 @@ Public Class PharmacyStore_IndentAuthorization2
                     Ritems4 = Nothing
 
                     Dt.AcceptChanges()
-                    ' bind the reapeater
+                    ' bind the reapeater; its new footer holds no edited line
                     RptAddItems.DataSource = Dt
                     RptAddItems.DataBind()
+                    hdnMode.Value = "0"
                     disabletext()
 
                 Case "ClearTxt"

@@ -85,6 +85,10 @@ Public Class PageTests
         Assert.DoesNotContain("Failed to Add/Edit items", site.ClickImage("imgAdd", "_TxtItem", "Pantoprazole 40mg Tab", "_TxtItemhidden", "IT006", "_txtSupplierhidden", "SU2", "_TxtQty", "20", "_txtIndno", "104"))
         Assert.Equal({"IT001", "IT002", "IT005", "IT006"}, site.Values("TxtItembindhidden"))
         Assert.Equal("104", site.Values("txtindnobind").Last())
+        ' An Edit that a Delete ends leaves the duplicate rule in force.
+        site.ClickImage("ctl01_ImageButton1")
+        site.ClickImage("ctl02_imgDelete")
+        Assert.Contains("ShowError('Warning','Item duplicate ')", site.ClickImage("imgAdd", "_TxtItem", "Paracetamol 500mg Tab", "_TxtItemhidden", "IT001", "_TxtQty", "5"))
     End Sub
 
     <Fact>
