@@ -21,8 +21,7 @@ Partial Public Class pharmacystore_indentauthorize2_aspx
 
         ctrl.Controls.Add(ctrl2)
 
-        ctrl.Controls.Add(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                        "))
+        ctrl.Controls.Add(New System.Web.UI.LiteralControl(vbCrLf & "                                        "))
 
         AddHandler ctrl.DataBinding, New System.EventHandler(AddressOf Me.__DataBinding__control23)
 
@@ -45,12 +44,9 @@ Partial Public Class pharmacystore_indentauthorize2_aspx
 
         ctrl = New System.Web.UI.DataBoundLiteralControl(2, 1)
 
-        ctrl.SetStaticString(0, Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                            ")
-        ctrl.SetStaticString(1, Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                            " & _
-                    Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                            ")
+        ctrl.SetStaticString(0, vbCrLf & "                                            ")
+        ctrl.SetStaticString(1, vbCrLf & "                                            " & _
+                    vbCrLf & "                                            ")
 
         AddHandler ctrl.DataBinding, New System.EventHandler(AddressOf Me.__DataBind__control27)
 
@@ -108,8 +104,7 @@ Partial Public Class pharmacystore_indentauthorize2_aspx
 
         ctrl.Controls.Add(ctrl2)
 
-        ctrl.Controls.Add(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                        "))
+        ctrl.Controls.Add(New System.Web.UI.LiteralControl(vbCrLf & "                                        "))
 
         AddHandler ctrl.DataBinding, New System.EventHandler(AddressOf Me.__DataBinding__control26)
 
@@ -190,22 +185,19 @@ Partial Public Class pharmacystore_indentauthorize2_aspx
 
         ctrl.Attributes("class") = "tditem highlightTR"
 
-        ctrl.Controls.Add(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                            "))
+        ctrl.Controls.Add(New System.Web.UI.LiteralControl(vbCrLf & "                                            "))
 
         Dim ctrl1 As System.Web.UI.HtmlControls.HtmlInputText = Me.__BuildControl__control30
 
         ctrl.Controls.Add(ctrl1)
 
-        ctrl.Controls.Add(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                            "))
+        ctrl.Controls.Add(New System.Web.UI.LiteralControl(vbCrLf & "                                            "))
 
         Dim ctrl2 As System.Web.UI.HtmlControls.HtmlInputHidden = Me.__BuildControl__control31
 
         ctrl.Controls.Add(ctrl2)
 
-        ctrl.Controls.Add(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                        "))
+        ctrl.Controls.Add(New System.Web.UI.LiteralControl(vbCrLf & "                                        "))
 
         AddHandler ctrl.DataBinding, New System.EventHandler(AddressOf Me.__DataBinding__control29)
 
@@ -228,10 +220,8 @@ Partial Public Class pharmacystore_indentauthorize2_aspx
 
         ctrl = New System.Web.UI.DataBoundLiteralControl(2, 1)
 
-        ctrl.SetStaticString(0, Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                            ")
-        ctrl.SetStaticString(1, Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                        ")
+        ctrl.SetStaticString(0, vbCrLf & "                                            ")
+        ctrl.SetStaticString(1, vbCrLf & "                                        ")
 
         AddHandler ctrl.DataBinding, New System.EventHandler(AddressOf Me.__DataBind__control33)
 
@@ -282,10 +272,8 @@ Partial Public Class pharmacystore_indentauthorize2_aspx
 
         ctrl = New System.Web.UI.DataBoundLiteralControl(2, 1)
 
-        ctrl.SetStaticString(0, Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                            ")
-        ctrl.SetStaticString(1, Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                            ")
+        ctrl.SetStaticString(0, vbCrLf & "                                            ")
+        ctrl.SetStaticString(1, vbCrLf & "                                            ")
 
         AddHandler ctrl.DataBinding, New System.EventHandler(AddressOf Me.__DataBind__control35)
 
@@ -343,8 +331,7 @@ Partial Public Class pharmacystore_indentauthorize2_aspx
 
         ctrl.Controls.Add(ctrl2)
 
-        ctrl.Controls.Add(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                        "))
+        ctrl.Controls.Add(New System.Web.UI.LiteralControl(vbCrLf & "                                        "))
 
         AddHandler ctrl.DataBinding, New System.EventHandler(AddressOf Me.__DataBinding__control34)
 
@@ -367,10 +354,8 @@ Partial Public Class pharmacystore_indentauthorize2_aspx
 
         ctrl = New System.Web.UI.DataBoundLiteralControl(2, 1)
 
-        ctrl.SetStaticString(0, Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                            ")
-        ctrl.SetStaticString(1, Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                        ")
+        ctrl.SetStaticString(0, vbCrLf & "                                            ")
+        ctrl.SetStaticString(1, vbCrLf & "                                        ")
 
         AddHandler ctrl.DataBinding, New System.EventHandler(AddressOf Me.__DataBind__control38)
 
@@ -421,10 +406,8 @@ Partial Public Class pharmacystore_indentauthorize2_aspx
 
         ctrl = New System.Web.UI.DataBoundLiteralControl(2, 1)
 
-        ctrl.SetStaticString(0, Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                            ")
-        ctrl.SetStaticString(1, Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                        ")
+        ctrl.SetStaticString(0, vbCrLf & "                                            ")
+        ctrl.SetStaticString(1, vbCrLf & "                                        ")
 
         AddHandler ctrl.DataBinding, New System.EventHandler(AddressOf Me.__DataBind__control40)
 
@@ -475,10 +458,8 @@ Partial Public Class pharmacystore_indentauthorize2_aspx
 
         ctrl = New System.Web.UI.DataBoundLiteralControl(2, 1)
 
-        ctrl.SetStaticString(0, Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                            ")
-        ctrl.SetStaticString(1, Global.Microsoft.VisualBasic.ChrW(13) & _
-                    Global.Microsoft.VisualBasic.ChrW(10) & "                                        ")
+        ctrl.SetStaticString(0, vbCrLf & "                                            ")
+        ctrl.SetStaticString(1, vbCrLf & "                                        ")
 
         AddHandler ctrl.DataBinding, New System.EventHandler(AddressOf Me.__DataBind__control42)
 

@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports Microsoft.VisualBasic
 Imports System
 Imports System.Web.UI.WebControls
