@@ -63,12 +63,12 @@ Public Class PharmacyStore_IndentAuthorization2
             If dt.Rows(0).Item("HON_DECIMAL").ToString().Trim().Length > 0 Then
                 hidTotalDecimal.Value = dt.Rows(0).Item("HON_DECIMAL")
             Else
-                hidTotalDecimal.Value = CInt(2)
+                hidTotalDecimal.Value = 2
             End If
             If dt.Rows(0).Item("HON_INVENTORYDECIMAL").ToString().Trim().Length > 0 Then
                 hidrateDecimal.Value = dt.Rows(0).Item("HON_INVENTORYDECIMAL")
             Else
-                hidrateDecimal.Value = CInt(2)
+                hidrateDecimal.Value = 2
             End If
             Return True
         Catch ex As Exception
@@ -83,33 +83,23 @@ Public Class PharmacyStore_IndentAuthorization2
         Try
             If (e.Item.ItemType = System.Web.UI.WebControls.ListItemType.Item Or e.Item.ItemType = System.Web.UI.WebControls.ListItemType.AlternatingItem) Then
 
-                Dim txtauthority As New HtmlInputText
-                Dim txtcons As New HtmlInputText
                 Dim constxt As New HtmlInputText
-                Dim authoritytxt As New HtmlInputText
 
-                Dim consmtnhidden As New HtmlInputHidden
                 Dim conshidden As New HtmlInputHidden
-                Dim authorityhidden As New HtmlInputHidden
-                Dim hdnmarkhidden As New HtmlInputHidden
 
                 conshidden = e.Item.FindControl("conshidden")
                 constxt = e.Item.FindControl("constxt")
 
-                If (DirectCast(e.Item.FindControl("hdnmark"), HtmlInputHidden)).Value = "Y" Then
+                If DirectCast(e.Item.FindControl("hdnmark"), HtmlInputHidden).Value = "Y" Then
                     DirectCast(e.Item.FindControl("trmast"), HtmlTableRow).Style.Add("background-color", "rgba(174, 218, 228, 0.65)")
                 Else
                     DirectCast(e.Item.FindControl("trmast"), HtmlTableRow).Style.Add("background-color", "rgba(255, 255, 0, 0.27)")
                 End If
-                If (DirectCast(e.Item.FindControl("hdnpono"), HtmlInputHidden)).Value <> "" Then
+                If DirectCast(e.Item.FindControl("hdnpono"), HtmlInputHidden).Value <> "" Then
                     DirectCast(e.Item.FindControl("trmast"), HtmlTableRow).Style.Add("background-color", "rgba(208, 151, 159, 0.65)")
                 End If
-                Dim DtcalDetails As New DataTable
-                Dim dtmedicine As New DataTable
                 Dim consdt As New DataTable
-                Dim stnkdt As New DataTable
 
-                Dim bllclass As New IndentPreparationBLL
                 Dim BLLObj As New IndentAuthorizeBLL()
 
                 consdt = BLLObj.consumptiondays(Session("StoreCounter"), consmtntxt.Value)
@@ -157,7 +147,7 @@ Public Class PharmacyStore_IndentAuthorization2
         Dim hdnmarks As String = String.Empty
         If rptIndentAuthorize.Items.Count > 0 Then
 
-            If (DirectCast(rptIndentAuthorize.Items(0).FindControl("hdnmark"), HtmlInputHidden)).Value = "Y" Then
+            If DirectCast(rptIndentAuthorize.Items(0).FindControl("hdnmark"), HtmlInputHidden).Value = "Y" Then
                 objGen.RunScript(Me, "$('#rptIndentAuthorize_tdindnumb_0').click();", True)
             Else
                 objGen.RunScript(Me, "$('#rptIndentAuthorize_closechk_0').click();", True)
@@ -185,8 +175,6 @@ Public Class PharmacyStore_IndentAuthorization2
             Dim detailDTOList As New List(Of IndentAuthorizeDto)
 
             With rptIndentAuthorize
-                Dim bllclass As New IndentPreparationBLL
-                Dim dt As New DataTable
 
                 For i = 0 To rptIndentAuthorize.Items.Count - 1
                     Dim detailDTO As New IndentAuthorizeDto()
@@ -350,13 +338,13 @@ Public Class PharmacyStore_IndentAuthorization2
                 Case "AddRow"
 
                     Dim Ritems1 As Control = RptAddItems.Controls(RptAddItems.Controls.Count - 1).Controls(0)
-                    If (DirectCast(Ritems1.FindControl("TxtItem"), HtmlInputText).Value.Trim = "") = True Then
+                    If DirectCast(Ritems1.FindControl("TxtItem"), HtmlInputText).Value.Trim = "" Then
                         objGenFun.RunScript(Me, "ShowError('Warning','Item Name cannot be blank');", False)
                         ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
                         DirectCast(Ritems1.FindControl("TxtItem"), HtmlInputText).Focus()
                         Exit Sub
                     End If
-                    If (Val((DirectCast(Ritems1.FindControl("TxtQty"), HtmlInputText).Value)) > 0) = False Then
+                    If Not Val(DirectCast(Ritems1.FindControl("TxtQty"), HtmlInputText).Value) > 0 Then
                         objGenFun.RunScript(Me, "ShowError('Warning','Quantity cannot be blank');", False)
                         ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
                         DirectCast(Ritems1.FindControl("TxtQty"), HtmlInputText).Focus()
@@ -389,29 +377,29 @@ Public Class PharmacyStore_IndentAuthorization2
                         rs("supcode") = DirectCast(Ritems.Items(i).FindControl("txtSupplierbindhidden"), HtmlInputHidden).Value
 
                         rs("Quantity") = DirectCast(Ritems.Items(i).FindControl("TxtQtybind"), HtmlInputText).Value
-                        rs("store_stk") = CType((Ritems.Items(i).FindControl("txtstrstockbind")), HtmlInputText).Value
-                        rs("Loc_stock") = CType((Ritems.Items(i).FindControl("txtlocstockbind")), HtmlInputText).Value
-                        rs("Unit") = CType((Ritems.Items(i).FindControl("txtUnitbind")), HtmlInputText).Value
-                        rs("Supplier") = CType((Ritems.Items(i).FindControl("txtSupplierbind")), HtmlInputText).Value
-                        rs("Saved") = CType((Ritems.Items(i).FindControl("HidSaved")), HtmlInputHidden).Value
-                        rs("Removed") = CType((Ritems.Items(i).FindControl("hidRemoved")), HtmlInputHidden).Value
-                        rs("ITN_SLNO") = CType((Ritems.Items(i).FindControl("hidItnSlno")), HtmlInputHidden).Value
-                        rs("ITN_STRIP") = CType((Ritems.Items(i).FindControl("hiditnstrip")), HtmlInputHidden).Value
-                        rs("countnos") = CType((Ritems.Items(i).FindControl("hdncountbind")), HtmlInputHidden).Value
-                        rs("INC_MARK") = CType((Ritems.Items(i).FindControl("hdnincmarksbind")), HtmlInputHidden).Value
+                        rs("store_stk") = CType(Ritems.Items(i).FindControl("txtstrstockbind"), HtmlInputText).Value
+                        rs("Loc_stock") = CType(Ritems.Items(i).FindControl("txtlocstockbind"), HtmlInputText).Value
+                        rs("Unit") = CType(Ritems.Items(i).FindControl("txtUnitbind"), HtmlInputText).Value
+                        rs("Supplier") = CType(Ritems.Items(i).FindControl("txtSupplierbind"), HtmlInputText).Value
+                        rs("Saved") = CType(Ritems.Items(i).FindControl("HidSaved"), HtmlInputHidden).Value
+                        rs("Removed") = CType(Ritems.Items(i).FindControl("hidRemoved"), HtmlInputHidden).Value
+                        rs("ITN_SLNO") = CType(Ritems.Items(i).FindControl("hidItnSlno"), HtmlInputHidden).Value
+                        rs("ITN_STRIP") = CType(Ritems.Items(i).FindControl("hiditnstrip"), HtmlInputHidden).Value
+                        rs("countnos") = CType(Ritems.Items(i).FindControl("hdncountbind"), HtmlInputHidden).Value
+                        rs("INC_MARK") = CType(Ritems.Items(i).FindControl("hdnincmarksbind"), HtmlInputHidden).Value
 
 
-                        rs("CMC_DESC") = CType((Ritems.Items(i).FindControl("txtCombbind")), HtmlInputText).Value
-                        rs("MFC_DESC") = CType((Ritems.Items(i).FindControl("txtManufbind")), HtmlInputText).Value
-                        rs("DOC_NAME") = CType((Ritems.Items(i).FindControl("txtdocnamebind")), HtmlInputText).Value
+                        rs("CMC_DESC") = CType(Ritems.Items(i).FindControl("txtCombbind"), HtmlInputText).Value
+                        rs("MFC_DESC") = CType(Ritems.Items(i).FindControl("txtManufbind"), HtmlInputText).Value
+                        rs("DOC_NAME") = CType(Ritems.Items(i).FindControl("txtdocnamebind"), HtmlInputText).Value
 
-                        rs("Value") = CType((Ritems.Items(i).FindControl("TxtValuebind")), HtmlInputText).Value
-                        rs("Free_qty") = CType((Ritems.Items(i).FindControl("TxtFQtybind")), HtmlInputText).Value
-                        rs("Itn_Prate") = CType((Ritems.Items(i).FindControl("TxtRatebind")), HtmlInputText).Value
-                        rs("saleqty") = CType((Ritems.Items(i).FindControl("TxtSalesbind")), HtmlInputText).Value
-                        rs("DO_CODE") = CType((Ritems.Items(i).FindControl("hiddocode")), HtmlInputHidden).Value
-                        rs("INC_SLNO") = CType((Ritems.Items(i).FindControl("txtindnobind")), HtmlInputText).Value
-                        rs("IN_NO") = CType((Ritems.Items(i).FindControl("hdnindnosbind")), HtmlInputText).Value
+                        rs("Value") = CType(Ritems.Items(i).FindControl("TxtValuebind"), HtmlInputText).Value
+                        rs("Free_qty") = CType(Ritems.Items(i).FindControl("TxtFQtybind"), HtmlInputText).Value
+                        rs("Itn_Prate") = CType(Ritems.Items(i).FindControl("TxtRatebind"), HtmlInputText).Value
+                        rs("saleqty") = CType(Ritems.Items(i).FindControl("TxtSalesbind"), HtmlInputText).Value
+                        rs("DO_CODE") = CType(Ritems.Items(i).FindControl("hiddocode"), HtmlInputHidden).Value
+                        rs("INC_SLNO") = CType(Ritems.Items(i).FindControl("txtindnobind"), HtmlInputText).Value
+                        rs("IN_NO") = CType(Ritems.Items(i).FindControl("hdnindnosbind"), HtmlInputText).Value
 
 
                         Dt.Rows.Add(rs)
@@ -556,7 +544,7 @@ Public Class PharmacyStore_IndentAuthorization2
                             For VSL2 = 0 To RptAddItems.Items.Count - 1
 
                                 If DirectCast(Ritems4.Items(VSL1).FindControl("hdncountbind"), HtmlInputHidden).Value <> 1 Then
-                                    If (DirectCast(Ritems4.Items(VSL1).FindControl("txtindnobind"), HtmlInputText).Value = DirectCast(RptAddItems.Items(VSL2).FindControl("txtindnobind"), HtmlInputText).Value) = True And (DirectCast(RptAddItems.Items(VSL2).FindControl("hidRemoved"), HtmlInputHidden).Value = "1") = True Then
+                                    If DirectCast(Ritems4.Items(VSL1).FindControl("txtindnobind"), HtmlInputText).Value = DirectCast(RptAddItems.Items(VSL2).FindControl("txtindnobind"), HtmlInputText).Value And DirectCast(RptAddItems.Items(VSL2).FindControl("hidRemoved"), HtmlInputHidden).Value = "1" Then
                                         Removecount = Removecount + 1
                                     End If
                                 End If
@@ -699,9 +687,9 @@ Public Class PharmacyStore_IndentAuthorization2
 
                 Dim RQty As Integer = CInt(FormatNumber(dt.Rows(0)("ITN_QTY"), 0, TriState.True, TriState.False, TriState.False))
                 Dim RStrip As Object = IIf(dt.Rows(0)("ITN_STRIP") = 0, 1, dt.Rows(0)("ITN_STRIP"))
-                If (Convert.ToInt32(Quantity) > 0 And Convert.ToInt32(RQty) > 0) = True Then
+                If Convert.ToInt32(Quantity) > 0 And RQty > 0 Then
 
-                    If (CDbl(Quantity) Mod CDbl(RQty) = 0) = False Then
+                    If CDbl(Quantity) Mod CDbl(RQty) <> 0 Then
 
 
                         Quantity = CDbl(Quantity) - Math.Ceiling(CDbl(Quantity) Mod CDbl(RQty))
@@ -711,7 +699,7 @@ Public Class PharmacyStore_IndentAuthorization2
 
 
                     Dim FQty As Integer
-                    If CInt(clcQty Mod 10) > 5 And (clcQty Mod RStrip) > 0 Then
+                    If clcQty Mod 10 > 5 And (clcQty Mod RStrip) > 0 Then
                         FQty = (Math.Round(CDec(clcQty)) + (RStrip - (clcQty Mod RStrip)))
                     ElseIf RStrip Mod 10 = 0 Then
                         FQty = (Math.Round(CDec(clcQty)) - (clcQty Mod 10))
@@ -719,10 +707,10 @@ Public Class PharmacyStore_IndentAuthorization2
                         FQty = (Math.Round(CDec(clcQty)))
                     End If
 
-                    FreeQTY = CInt(FQty)
+                    FreeQTY = FQty
                     If FreeQTY > 0 Then
                         StrData.Add("FQty", FreeQTY)
-                        If IsDBNull(dt.Rows(0)("ITN_ACTPRATE")) = False Then
+                        If Not IsDBNull(dt.Rows(0)("ITN_ACTPRATE")) Then
                             StrData.Add("rate", FormatNumber(dt.Rows(0)("ITN_ACTPRATE"), ratedecml, TriState.True, TriState.False, TriState.False))
                         Else
                             StrData.Add("rate", "0")
@@ -745,8 +733,6 @@ Public Class PharmacyStore_IndentAuthorization2
             objGen.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
             StrData.Add("rate", 0)
             Return StrData
-        Finally
-
         End Try
     End Function
 
