@@ -337,23 +337,21 @@ Public Class PharmacyStore_IndentAuthorization2
 
                 Case "AddRow"
 
-                    Dim Ritems1 As Control = RptAddItems.Controls(RptAddItems.Controls.Count - 1).Controls(0)
-                    If DirectCast(Ritems1.FindControl("TxtItem"), HtmlInputText).Value.Trim = "" Then
+                    Dim footer As Control = RptAddItems.Controls(RptAddItems.Controls.Count - 1).Controls(0)
+                    If DirectCast(footer.FindControl("TxtItem"), HtmlInputText).Value.Trim = "" Then
                         objGenFun.RunScript(Me, "ShowError('Warning','Item Name cannot be blank');", False)
                         ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
-                        DirectCast(Ritems1.FindControl("TxtItem"), HtmlInputText).Focus()
+                        DirectCast(footer.FindControl("TxtItem"), HtmlInputText).Focus()
                         Exit Sub
                     End If
-                    If Not Val(DirectCast(Ritems1.FindControl("TxtQty"), HtmlInputText).Value) > 0 Then
+                    If Not Val(DirectCast(footer.FindControl("TxtQty"), HtmlInputText).Value) > 0 Then
                         objGenFun.RunScript(Me, "ShowError('Warning','Quantity cannot be blank');", False)
                         ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
-                        DirectCast(Ritems1.FindControl("TxtQty"), HtmlInputText).Focus()
+                        DirectCast(footer.FindControl("TxtQty"), HtmlInputText).Focus()
                         Exit Sub
                     End If
 
-                    Ritems1 = Nothing
 
-                    Dim Ritems As Repeater = RptAddItems
 
 
                     ' get repeater values & add to datatable
@@ -367,90 +365,88 @@ Public Class PharmacyStore_IndentAuthorization2
                         slnos = slnos + 1
                         rs("Sl") = slnos
 
-                        If DirectCast(Ritems.Items(i).FindControl("hidRemoved"), HtmlInputHidden).Value <> "1" Then
+                        If DirectCast(RptAddItems.Items(i).FindControl("hidRemoved"), HtmlInputHidden).Value <> "1" Then
                             SlCount += 1
                         End If
 
                         rs("VSl") = SlCount ' Vsl No Without Removed record
-                        rs("Item") = DirectCast(Ritems.Items(i).FindControl("TxtItembind"), HtmlInputText).Value
-                        rs("Itemcode") = DirectCast(Ritems.Items(i).FindControl("TxtItembindhidden"), HtmlInputHidden).Value
-                        rs("supcode") = DirectCast(Ritems.Items(i).FindControl("txtSupplierbindhidden"), HtmlInputHidden).Value
+                        rs("Item") = DirectCast(RptAddItems.Items(i).FindControl("TxtItembind"), HtmlInputText).Value
+                        rs("Itemcode") = DirectCast(RptAddItems.Items(i).FindControl("TxtItembindhidden"), HtmlInputHidden).Value
+                        rs("supcode") = DirectCast(RptAddItems.Items(i).FindControl("txtSupplierbindhidden"), HtmlInputHidden).Value
 
-                        rs("Quantity") = DirectCast(Ritems.Items(i).FindControl("TxtQtybind"), HtmlInputText).Value
-                        rs("store_stk") = CType(Ritems.Items(i).FindControl("txtstrstockbind"), HtmlInputText).Value
-                        rs("Loc_stock") = CType(Ritems.Items(i).FindControl("txtlocstockbind"), HtmlInputText).Value
-                        rs("Unit") = CType(Ritems.Items(i).FindControl("txtUnitbind"), HtmlInputText).Value
-                        rs("Supplier") = CType(Ritems.Items(i).FindControl("txtSupplierbind"), HtmlInputText).Value
-                        rs("Saved") = CType(Ritems.Items(i).FindControl("HidSaved"), HtmlInputHidden).Value
-                        rs("Removed") = CType(Ritems.Items(i).FindControl("hidRemoved"), HtmlInputHidden).Value
-                        rs("ITN_SLNO") = CType(Ritems.Items(i).FindControl("hidItnSlno"), HtmlInputHidden).Value
-                        rs("ITN_STRIP") = CType(Ritems.Items(i).FindControl("hiditnstrip"), HtmlInputHidden).Value
-                        rs("countnos") = CType(Ritems.Items(i).FindControl("hdncountbind"), HtmlInputHidden).Value
-                        rs("INC_MARK") = CType(Ritems.Items(i).FindControl("hdnincmarksbind"), HtmlInputHidden).Value
+                        rs("Quantity") = DirectCast(RptAddItems.Items(i).FindControl("TxtQtybind"), HtmlInputText).Value
+                        rs("store_stk") = CType(RptAddItems.Items(i).FindControl("txtstrstockbind"), HtmlInputText).Value
+                        rs("Loc_stock") = CType(RptAddItems.Items(i).FindControl("txtlocstockbind"), HtmlInputText).Value
+                        rs("Unit") = CType(RptAddItems.Items(i).FindControl("txtUnitbind"), HtmlInputText).Value
+                        rs("Supplier") = CType(RptAddItems.Items(i).FindControl("txtSupplierbind"), HtmlInputText).Value
+                        rs("Saved") = CType(RptAddItems.Items(i).FindControl("HidSaved"), HtmlInputHidden).Value
+                        rs("Removed") = CType(RptAddItems.Items(i).FindControl("hidRemoved"), HtmlInputHidden).Value
+                        rs("ITN_SLNO") = CType(RptAddItems.Items(i).FindControl("hidItnSlno"), HtmlInputHidden).Value
+                        rs("ITN_STRIP") = CType(RptAddItems.Items(i).FindControl("hiditnstrip"), HtmlInputHidden).Value
+                        rs("countnos") = CType(RptAddItems.Items(i).FindControl("hdncountbind"), HtmlInputHidden).Value
+                        rs("INC_MARK") = CType(RptAddItems.Items(i).FindControl("hdnincmarksbind"), HtmlInputHidden).Value
 
 
-                        rs("CMC_DESC") = CType(Ritems.Items(i).FindControl("txtCombbind"), HtmlInputText).Value
-                        rs("MFC_DESC") = CType(Ritems.Items(i).FindControl("txtManufbind"), HtmlInputText).Value
-                        rs("DOC_NAME") = CType(Ritems.Items(i).FindControl("txtdocnamebind"), HtmlInputText).Value
+                        rs("CMC_DESC") = CType(RptAddItems.Items(i).FindControl("txtCombbind"), HtmlInputText).Value
+                        rs("MFC_DESC") = CType(RptAddItems.Items(i).FindControl("txtManufbind"), HtmlInputText).Value
+                        rs("DOC_NAME") = CType(RptAddItems.Items(i).FindControl("txtdocnamebind"), HtmlInputText).Value
 
-                        rs("Value") = CType(Ritems.Items(i).FindControl("TxtValuebind"), HtmlInputText).Value
-                        rs("Free_qty") = CType(Ritems.Items(i).FindControl("TxtFQtybind"), HtmlInputText).Value
-                        rs("Itn_Prate") = CType(Ritems.Items(i).FindControl("TxtRatebind"), HtmlInputText).Value
-                        rs("saleqty") = CType(Ritems.Items(i).FindControl("TxtSalesbind"), HtmlInputText).Value
-                        rs("DO_CODE") = CType(Ritems.Items(i).FindControl("hiddocode"), HtmlInputHidden).Value
-                        rs("INC_SLNO") = CType(Ritems.Items(i).FindControl("txtindnobind"), HtmlInputText).Value
-                        rs("IN_NO") = CType(Ritems.Items(i).FindControl("hdnindnosbind"), HtmlInputText).Value
+                        rs("Value") = CType(RptAddItems.Items(i).FindControl("TxtValuebind"), HtmlInputText).Value
+                        rs("Free_qty") = CType(RptAddItems.Items(i).FindControl("TxtFQtybind"), HtmlInputText).Value
+                        rs("Itn_Prate") = CType(RptAddItems.Items(i).FindControl("TxtRatebind"), HtmlInputText).Value
+                        rs("saleqty") = CType(RptAddItems.Items(i).FindControl("TxtSalesbind"), HtmlInputText).Value
+                        rs("DO_CODE") = CType(RptAddItems.Items(i).FindControl("hiddocode"), HtmlInputHidden).Value
+                        rs("INC_SLNO") = CType(RptAddItems.Items(i).FindControl("txtindnobind"), HtmlInputText).Value
+                        rs("IN_NO") = CType(RptAddItems.Items(i).FindControl("hdnindnosbind"), HtmlInputText).Value
 
 
                         Dt.Rows.Add(rs)
 
                     Next
 
-                    Ritems = Nothing
                     'add
-                    Dim Ritems4 As Control = RptAddItems.Controls(RptAddItems.Controls.Count - 1).Controls(0)
 
-                    Dim sU As String = DirectCast(Ritems4.FindControl("TxtItemhidden"), HtmlInputHidden).Value.Trim
-                    If Not hdnMode.Value.Trim = "E" And Dt.Select("Itemcode='" & sU & "' and Removed <> 1").Count > 0 Then
+                    Dim itemCode As String = DirectCast(footer.FindControl("TxtItemhidden"), HtmlInputHidden).Value.Trim
+                    If Not hdnMode.Value.Trim = "E" And Dt.Select("Itemcode='" & itemCode & "' and Removed <> 1").Count > 0 Then
                         objGenFun.RunScript(Me, "ShowError('Warning','Item duplicate ');", False)
                         ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
-                        DirectCast(Ritems4.FindControl("TxtItem"), HtmlInputText).Focus()
+                        DirectCast(footer.FindControl("TxtItem"), HtmlInputText).Focus()
                         Exit Sub
                     End If
                     rs = Dt.NewRow
 
                     rs("Sl") = slnos + 1
-                    If Not Dt.Select("Sl='" & DirectCast(Ritems4.FindControl("footerslno"), HtmlInputHidden).Value & "'").Count = 0 And hdnMode.Value = "E" Then
+                    If Not Dt.Select("Sl='" & DirectCast(footer.FindControl("footerslno"), HtmlInputHidden).Value & "'").Count = 0 And hdnMode.Value = "E" Then
                         hdnMode.Value = "0"
                         add = 1
 
-                        rs = Dt.Select("Sl='" & DirectCast(Ritems4.FindControl("footerslno"), HtmlInputHidden).Value & "'").FirstOrDefault
+                        rs = Dt.Select("Sl='" & DirectCast(footer.FindControl("footerslno"), HtmlInputHidden).Value & "'").FirstOrDefault
                     Else
                         rs("Sl") = slnos + 1
                     End If
-                    rs("Item") = DirectCast(Ritems4.FindControl("TxtItem"), HtmlInputText).Value
-                    rs("Itemcode") = DirectCast(Ritems4.FindControl("TxtItemhidden"), HtmlInputHidden).Value
-                    rs("supcode") = DirectCast(Ritems4.FindControl("txtSupplierhidden"), HtmlInputHidden).Value
+                    rs("Item") = DirectCast(footer.FindControl("TxtItem"), HtmlInputText).Value
+                    rs("Itemcode") = DirectCast(footer.FindControl("TxtItemhidden"), HtmlInputHidden).Value
+                    rs("supcode") = DirectCast(footer.FindControl("txtSupplierhidden"), HtmlInputHidden).Value
 
-                    rs("Quantity") = DirectCast(Ritems4.FindControl("TxtQty"), HtmlInputText).Value
-                    rs("store_stk") = DirectCast(Ritems4.FindControl("Txtstrstock"), HtmlInputText).Value
-                    rs("Loc_stock") = DirectCast(Ritems4.FindControl("Txtlocstock"), HtmlInputText).Value
-                    rs("Unit") = DirectCast(Ritems4.FindControl("txtUnit"), HtmlInputText).Value
-                    rs("Supplier") = DirectCast(Ritems4.FindControl("txtSupplier"), HtmlInputText).Value
+                    rs("Quantity") = DirectCast(footer.FindControl("TxtQty"), HtmlInputText).Value
+                    rs("store_stk") = DirectCast(footer.FindControl("Txtstrstock"), HtmlInputText).Value
+                    rs("Loc_stock") = DirectCast(footer.FindControl("Txtlocstock"), HtmlInputText).Value
+                    rs("Unit") = DirectCast(footer.FindControl("txtUnit"), HtmlInputText).Value
+                    rs("Supplier") = DirectCast(footer.FindControl("txtSupplier"), HtmlInputText).Value
 
-                    rs("CMC_DESC") = DirectCast(Ritems4.FindControl("txtComb"), HtmlInputText).Value
-                    rs("MFC_DESC") = DirectCast(Ritems4.FindControl("txtManuf"), HtmlInputText).Value
-                    rs("DOC_NAME") = DirectCast(Ritems4.FindControl("txtdocname"), HtmlInputText).Value
-                    rs("Value") = Val(DirectCast(Ritems4.FindControl("TxtValue"), HtmlInputText).Value)
-                    rs("Free_qty") = DirectCast(Ritems4.FindControl("TxtFQty"), HtmlInputText).Value
-                    rs("ITN_STRIP") = DirectCast(Ritems4.FindControl("hiditnstrip"), HtmlInputHidden).Value
-                    rs("countnos") = DirectCast(Ritems4.FindControl("hdncount"), HtmlInputHidden).Value
-                    rs("INC_MARK") = DirectCast(Ritems4.FindControl("hdnincmarks"), HtmlInputHidden).Value
-                    rs("Itn_Prate") = Val(DirectCast(Ritems4.FindControl("TxtRate"), HtmlInputText).Value)
-                    rs("saleqty") = DirectCast(Ritems4.FindControl("TxtSales"), HtmlInputText).Value
-                    rs("DO_CODE") = DirectCast(Ritems4.FindControl("hiddocode"), HtmlInputHidden).Value
-                    rs("INC_SLNO") = DirectCast(Ritems4.FindControl("txtindno"), HtmlInputText).Value
-                    rs("IN_NO") = DirectCast(Ritems4.FindControl("hdnindnos"), HtmlInputText).Value
+                    rs("CMC_DESC") = DirectCast(footer.FindControl("txtComb"), HtmlInputText).Value
+                    rs("MFC_DESC") = DirectCast(footer.FindControl("txtManuf"), HtmlInputText).Value
+                    rs("DOC_NAME") = DirectCast(footer.FindControl("txtdocname"), HtmlInputText).Value
+                    rs("Value") = Val(DirectCast(footer.FindControl("TxtValue"), HtmlInputText).Value)
+                    rs("Free_qty") = DirectCast(footer.FindControl("TxtFQty"), HtmlInputText).Value
+                    rs("ITN_STRIP") = DirectCast(footer.FindControl("hiditnstrip"), HtmlInputHidden).Value
+                    rs("countnos") = DirectCast(footer.FindControl("hdncount"), HtmlInputHidden).Value
+                    rs("INC_MARK") = DirectCast(footer.FindControl("hdnincmarks"), HtmlInputHidden).Value
+                    rs("Itn_Prate") = Val(DirectCast(footer.FindControl("TxtRate"), HtmlInputText).Value)
+                    rs("saleqty") = DirectCast(footer.FindControl("TxtSales"), HtmlInputText).Value
+                    rs("DO_CODE") = DirectCast(footer.FindControl("hiddocode"), HtmlInputHidden).Value
+                    rs("INC_SLNO") = DirectCast(footer.FindControl("txtindno"), HtmlInputText).Value
+                    rs("IN_NO") = DirectCast(footer.FindControl("hdnindnos"), HtmlInputText).Value
                     'add
                     If add <> 1 Then
 
@@ -460,14 +456,14 @@ Public Class PharmacyStore_IndentAuthorization2
                         rs("Removed") = 0
 
                     Else
-                        rs("ITN_SLNO") = DirectCast(Ritems4.FindControl("hidItnSlno"), HtmlInputHidden).Value
-                        rs("Saved") = DirectCast(Ritems4.FindControl("HidSaved"), HtmlInputHidden).Value
-                        rs("Removed") = DirectCast(Ritems4.FindControl("hidRemoved"), HtmlInputHidden).Value
+                        rs("ITN_SLNO") = DirectCast(footer.FindControl("hidItnSlno"), HtmlInputHidden).Value
+                        rs("Saved") = DirectCast(footer.FindControl("HidSaved"), HtmlInputHidden).Value
+                        rs("Removed") = DirectCast(footer.FindControl("hidRemoved"), HtmlInputHidden).Value
 
                     End If
 
 
-                    If DirectCast(Ritems4.FindControl("hidRemoved"), HtmlInputHidden).Value <> "1" Then
+                    If DirectCast(footer.FindControl("hidRemoved"), HtmlInputHidden).Value <> "1" Then
                         SlCount += 1
                     Else
                         SlCount = SlCount - 1
@@ -475,7 +471,6 @@ Public Class PharmacyStore_IndentAuthorization2
 
                     rs("VSl") = SlCount
                     disabletext()
-                    Ritems4 = Nothing
 
 
                     Dt.AcceptChanges()
@@ -489,62 +484,58 @@ Public Class PharmacyStore_IndentAuthorization2
                     hdnMode.Value = "E"
 
                     enabletext()
-                    Dim Ritems2 As Repeater = RptAddItems
 
                     Dt.Clear()
                     For i = 0 To RptAddItems.Items.Count - 1
-                        If e.CommandArgument = DirectCast(Ritems2.Items(i).FindControl("slnohidden"), HtmlInputHidden).Value Then
-                            Dim Ritems3 As Control = RptAddItems.Controls(RptAddItems.Controls.Count - 1).Controls(0)
-                            DirectCast(Ritems3.FindControl("footerslno"), HtmlInputHidden).Value = DirectCast(Ritems2.Items(i).FindControl("slnohidden"), HtmlInputHidden).Value
-                            DirectCast(Ritems3.FindControl("TxtItem"), HtmlInputText).Value = DirectCast(Ritems2.Items(i).FindControl("TxtItembind"), HtmlInputText).Value
-                            DirectCast(Ritems3.FindControl("TxtItemhidden"), HtmlInputHidden).Value = DirectCast(Ritems2.Items(i).FindControl("TxtItembindhidden"), HtmlInputHidden).Value
+                        If e.CommandArgument = DirectCast(RptAddItems.Items(i).FindControl("slnohidden"), HtmlInputHidden).Value Then
+                            Dim footer As Control = RptAddItems.Controls(RptAddItems.Controls.Count - 1).Controls(0)
+                            DirectCast(footer.FindControl("footerslno"), HtmlInputHidden).Value = DirectCast(RptAddItems.Items(i).FindControl("slnohidden"), HtmlInputHidden).Value
+                            DirectCast(footer.FindControl("TxtItem"), HtmlInputText).Value = DirectCast(RptAddItems.Items(i).FindControl("TxtItembind"), HtmlInputText).Value
+                            DirectCast(footer.FindControl("TxtItemhidden"), HtmlInputHidden).Value = DirectCast(RptAddItems.Items(i).FindControl("TxtItembindhidden"), HtmlInputHidden).Value
 
-                            DirectCast(Ritems3.FindControl("txtSupplierhidden"), HtmlInputHidden).Value = DirectCast(Ritems2.Items(i).FindControl("txtSupplierbindhidden"), HtmlInputHidden).Value
+                            DirectCast(footer.FindControl("txtSupplierhidden"), HtmlInputHidden).Value = DirectCast(RptAddItems.Items(i).FindControl("txtSupplierbindhidden"), HtmlInputHidden).Value
 
-                            DirectCast(Ritems3.FindControl("TxtQty"), HtmlInputText).Value = DirectCast(Ritems2.Items(i).FindControl("TxtQtybind"), HtmlInputText).Value
-                            DirectCast(Ritems3.FindControl("Txtstrstock"), HtmlInputText).Value = DirectCast(Ritems2.Items(i).FindControl("txtstrstockbind"), HtmlInputText).Value
-                            DirectCast(Ritems3.FindControl("Txtlocstock"), HtmlInputText).Value = DirectCast(Ritems2.Items(i).FindControl("txtlocstockbind"), HtmlInputText).Value
-                            DirectCast(Ritems3.FindControl("txtUnit"), HtmlInputText).Value = DirectCast(Ritems2.Items(i).FindControl("txtUnitbind"), HtmlInputText).Value
-                            DirectCast(Ritems3.FindControl("txtSupplier"), HtmlInputText).Value = DirectCast(Ritems2.Items(i).FindControl("txtSupplierbind"), HtmlInputText).Value
+                            DirectCast(footer.FindControl("TxtQty"), HtmlInputText).Value = DirectCast(RptAddItems.Items(i).FindControl("TxtQtybind"), HtmlInputText).Value
+                            DirectCast(footer.FindControl("Txtstrstock"), HtmlInputText).Value = DirectCast(RptAddItems.Items(i).FindControl("txtstrstockbind"), HtmlInputText).Value
+                            DirectCast(footer.FindControl("Txtlocstock"), HtmlInputText).Value = DirectCast(RptAddItems.Items(i).FindControl("txtlocstockbind"), HtmlInputText).Value
+                            DirectCast(footer.FindControl("txtUnit"), HtmlInputText).Value = DirectCast(RptAddItems.Items(i).FindControl("txtUnitbind"), HtmlInputText).Value
+                            DirectCast(footer.FindControl("txtSupplier"), HtmlInputText).Value = DirectCast(RptAddItems.Items(i).FindControl("txtSupplierbind"), HtmlInputText).Value
 
 
-                            DirectCast(Ritems3.FindControl("hidItnSlno"), HtmlInputHidden).Value = DirectCast(Ritems2.Items(i).FindControl("hidItnSlno"), HtmlInputHidden).Value
-                            DirectCast(Ritems3.FindControl("hiditnstrip"), HtmlInputHidden).Value = DirectCast(Ritems2.Items(i).FindControl("hiditnstrip"), HtmlInputHidden).Value
-                            DirectCast(Ritems3.FindControl("hdncount"), HtmlInputHidden).Value = DirectCast(Ritems2.Items(i).FindControl("hdncountbind"), HtmlInputHidden).Value
-                            DirectCast(Ritems3.FindControl("hdnincmarks"), HtmlInputHidden).Value = DirectCast(Ritems2.Items(i).FindControl("hdnincmarksbind"), HtmlInputHidden).Value
-                            DirectCast(Ritems3.FindControl("TxtItem"), HtmlInputText).Disabled = True
-                            DirectCast(Ritems3.FindControl("txtComb"), HtmlInputText).Value = DirectCast(Ritems2.Items(i).FindControl("txtCombbind"), HtmlInputText).Value
-                            DirectCast(Ritems3.FindControl("txtManuf"), HtmlInputText).Value = DirectCast(Ritems2.Items(i).FindControl("txtManufbind"), HtmlInputText).Value
-                            DirectCast(Ritems3.FindControl("txtdocname"), HtmlInputText).Value = DirectCast(Ritems2.Items(i).FindControl("txtdocnamebind"), HtmlInputText).Value
-                            DirectCast(Ritems3.FindControl("TxtValue"), HtmlInputText).Value = DirectCast(Ritems2.Items(i).FindControl("TxtValuebind"), HtmlInputText).Value
-                            DirectCast(Ritems3.FindControl("TxtFQty"), HtmlInputText).Value = DirectCast(Ritems2.Items(i).FindControl("TxtFQtybind"), HtmlInputText).Value
-                            DirectCast(Ritems3.FindControl("TxtRate"), HtmlInputText).Value = DirectCast(Ritems2.Items(i).FindControl("TxtRatebind"), HtmlInputText).Value
-                            DirectCast(Ritems3.FindControl("TxtSales"), HtmlInputText).Value = DirectCast(Ritems2.Items(i).FindControl("TxtSalesbind"), HtmlInputText).Value
-                            DirectCast(Ritems3.FindControl("txtindno"), HtmlInputText).Value = DirectCast(Ritems2.Items(i).FindControl("txtindnobind"), HtmlInputText).Value
-                            DirectCast(Ritems3.FindControl("hiddocode"), HtmlInputHidden).Value = DirectCast(Ritems2.Items(i).FindControl("hiddocode"), HtmlInputHidden).Value
-                            DirectCast(Ritems3.FindControl("HidSaved"), HtmlInputHidden).Value = DirectCast(Ritems2.Items(i).FindControl("HidSaved"), HtmlInputHidden).Value
-                            DirectCast(Ritems3.FindControl("hidRemoved"), HtmlInputHidden).Value = DirectCast(Ritems2.Items(i).FindControl("hidRemoved"), HtmlInputHidden).Value
-                            DirectCast(Ritems3.FindControl("hdnindnos"), HtmlInputText).Value = DirectCast(Ritems2.Items(i).FindControl("hdnindnosbind"), HtmlInputText).Value
-                            DirectCast(Ritems3.FindControl("TxtQty"), HtmlInputText).Focus()
-                            Ritems3 = Nothing
+                            DirectCast(footer.FindControl("hidItnSlno"), HtmlInputHidden).Value = DirectCast(RptAddItems.Items(i).FindControl("hidItnSlno"), HtmlInputHidden).Value
+                            DirectCast(footer.FindControl("hiditnstrip"), HtmlInputHidden).Value = DirectCast(RptAddItems.Items(i).FindControl("hiditnstrip"), HtmlInputHidden).Value
+                            DirectCast(footer.FindControl("hdncount"), HtmlInputHidden).Value = DirectCast(RptAddItems.Items(i).FindControl("hdncountbind"), HtmlInputHidden).Value
+                            DirectCast(footer.FindControl("hdnincmarks"), HtmlInputHidden).Value = DirectCast(RptAddItems.Items(i).FindControl("hdnincmarksbind"), HtmlInputHidden).Value
+                            DirectCast(footer.FindControl("TxtItem"), HtmlInputText).Disabled = True
+                            DirectCast(footer.FindControl("txtComb"), HtmlInputText).Value = DirectCast(RptAddItems.Items(i).FindControl("txtCombbind"), HtmlInputText).Value
+                            DirectCast(footer.FindControl("txtManuf"), HtmlInputText).Value = DirectCast(RptAddItems.Items(i).FindControl("txtManufbind"), HtmlInputText).Value
+                            DirectCast(footer.FindControl("txtdocname"), HtmlInputText).Value = DirectCast(RptAddItems.Items(i).FindControl("txtdocnamebind"), HtmlInputText).Value
+                            DirectCast(footer.FindControl("TxtValue"), HtmlInputText).Value = DirectCast(RptAddItems.Items(i).FindControl("TxtValuebind"), HtmlInputText).Value
+                            DirectCast(footer.FindControl("TxtFQty"), HtmlInputText).Value = DirectCast(RptAddItems.Items(i).FindControl("TxtFQtybind"), HtmlInputText).Value
+                            DirectCast(footer.FindControl("TxtRate"), HtmlInputText).Value = DirectCast(RptAddItems.Items(i).FindControl("TxtRatebind"), HtmlInputText).Value
+                            DirectCast(footer.FindControl("TxtSales"), HtmlInputText).Value = DirectCast(RptAddItems.Items(i).FindControl("TxtSalesbind"), HtmlInputText).Value
+                            DirectCast(footer.FindControl("txtindno"), HtmlInputText).Value = DirectCast(RptAddItems.Items(i).FindControl("txtindnobind"), HtmlInputText).Value
+                            DirectCast(footer.FindControl("hiddocode"), HtmlInputHidden).Value = DirectCast(RptAddItems.Items(i).FindControl("hiddocode"), HtmlInputHidden).Value
+                            DirectCast(footer.FindControl("HidSaved"), HtmlInputHidden).Value = DirectCast(RptAddItems.Items(i).FindControl("HidSaved"), HtmlInputHidden).Value
+                            DirectCast(footer.FindControl("hidRemoved"), HtmlInputHidden).Value = DirectCast(RptAddItems.Items(i).FindControl("hidRemoved"), HtmlInputHidden).Value
+                            DirectCast(footer.FindControl("hdnindnos"), HtmlInputText).Value = DirectCast(RptAddItems.Items(i).FindControl("hdnindnosbind"), HtmlInputText).Value
+                            DirectCast(footer.FindControl("TxtQty"), HtmlInputText).Focus()
 
                         End If
                     Next
-                    Ritems2 = Nothing
 
                 Case "DeleteRow"
-                    Dim Ritems4 As Repeater = RptAddItems
 
                     ' remove the row from repeater and internal table
                     Dt.Clear()
                     Removecount = 0
                     For VSL1 = 0 To RptAddItems.Items.Count - 1
 
-                        If e.CommandArgument = DirectCast(Ritems4.Items(VSL1).FindControl("slnohidden"), HtmlInputHidden).Value Then
+                        If e.CommandArgument = DirectCast(RptAddItems.Items(VSL1).FindControl("slnohidden"), HtmlInputHidden).Value Then
                             For VSL2 = 0 To RptAddItems.Items.Count - 1
 
-                                If DirectCast(Ritems4.Items(VSL1).FindControl("hdncountbind"), HtmlInputHidden).Value <> 1 Then
-                                    If DirectCast(Ritems4.Items(VSL1).FindControl("txtindnobind"), HtmlInputText).Value = DirectCast(RptAddItems.Items(VSL2).FindControl("txtindnobind"), HtmlInputText).Value And DirectCast(RptAddItems.Items(VSL2).FindControl("hidRemoved"), HtmlInputHidden).Value = "1" Then
+                                If DirectCast(RptAddItems.Items(VSL1).FindControl("hdncountbind"), HtmlInputHidden).Value <> 1 Then
+                                    If DirectCast(RptAddItems.Items(VSL1).FindControl("txtindnobind"), HtmlInputText).Value = DirectCast(RptAddItems.Items(VSL2).FindControl("txtindnobind"), HtmlInputText).Value And DirectCast(RptAddItems.Items(VSL2).FindControl("hidRemoved"), HtmlInputHidden).Value = "1" Then
                                         Removecount = Removecount + 1
                                     End If
                                 End If
@@ -552,13 +543,13 @@ Public Class PharmacyStore_IndentAuthorization2
                         End If
 
 
-                        If e.CommandArgument = DirectCast(Ritems4.Items(VSL1).FindControl("slnohidden"), HtmlInputHidden).Value Then
-                            If DirectCast(Ritems4.Items(VSL1).FindControl("hdncountbind"), HtmlInputHidden).Value = 1 Then
+                        If e.CommandArgument = DirectCast(RptAddItems.Items(VSL1).FindControl("slnohidden"), HtmlInputHidden).Value Then
+                            If DirectCast(RptAddItems.Items(VSL1).FindControl("hdncountbind"), HtmlInputHidden).Value = 1 Then
                                 objGenFun.RunScript(Me, "ShowError('Warning','Indent cannot delete completely');", True)
                                 ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
                                 Exit Sub
                             End If
-                            If Removecount > 0 And (Removecount + 1) = DirectCast(Ritems4.Items(VSL1).FindControl("hdncountbind"), HtmlInputHidden).Value Then
+                            If Removecount > 0 And (Removecount + 1) = DirectCast(RptAddItems.Items(VSL1).FindControl("hdncountbind"), HtmlInputHidden).Value Then
                                 objGenFun.RunScript(Me, "ShowError('Warning','Indent cannot delete completely');", True)
                                 ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
                                 Exit Sub
@@ -568,42 +559,42 @@ Public Class PharmacyStore_IndentAuthorization2
 
                         slnos = slnos + 1
                         rs("Sl") = slnos
-                        rs("Item") = DirectCast(Ritems4.Items(VSL1).FindControl("TxtItembind"), HtmlInputText).Value
-                        rs("Itemcode") = DirectCast(Ritems4.Items(VSL1).FindControl("TxtItembindhidden"), HtmlInputHidden).Value
+                        rs("Item") = DirectCast(RptAddItems.Items(VSL1).FindControl("TxtItembind"), HtmlInputText).Value
+                        rs("Itemcode") = DirectCast(RptAddItems.Items(VSL1).FindControl("TxtItembindhidden"), HtmlInputHidden).Value
 
-                        rs("supcode") = DirectCast(Ritems4.Items(VSL1).FindControl("txtSupplierbindhidden"), HtmlInputHidden).Value
+                        rs("supcode") = DirectCast(RptAddItems.Items(VSL1).FindControl("txtSupplierbindhidden"), HtmlInputHidden).Value
 
 
 
-                        rs("Quantity") = DirectCast(Ritems4.Items(VSL1).FindControl("TxtQtybind"), HtmlInputText).Value
-                        rs("store_stk") = DirectCast(Ritems4.Items(VSL1).FindControl("txtstrstockbind"), HtmlInputText).Value
-                        rs("Loc_stock") = DirectCast(Ritems4.Items(VSL1).FindControl("txtlocstockbind"), HtmlInputText).Value
-                        rs("Unit") = DirectCast(Ritems4.Items(VSL1).FindControl("txtUnitbind"), HtmlInputText).Value
-                        rs("Supplier") = DirectCast(Ritems4.Items(VSL1).FindControl("txtSupplierbind"), HtmlInputText).Value
-                        rs("Saved") = DirectCast(Ritems4.Items(VSL1).FindControl("HidSaved"), HtmlInputHidden).Value
-                        rs("ITN_SLNO") = DirectCast(Ritems4.Items(VSL1).FindControl("hidItnSlno"), HtmlInputHidden).Value
-                        rs("ITN_STRIP") = DirectCast(Ritems4.Items(VSL1).FindControl("hiditnstrip"), HtmlInputHidden).Value
-                        rs("countnos") = DirectCast(Ritems4.Items(VSL1).FindControl("hdncountbind"), HtmlInputHidden).Value
-                        rs("INC_MARK") = DirectCast(Ritems4.Items(VSL1).FindControl("hdnincmarksbind"), HtmlInputHidden).Value
-                        rs("CMC_DESC") = DirectCast(Ritems4.Items(VSL1).FindControl("txtCombbind"), HtmlInputText).Value
-                        rs("MFC_DESC") = DirectCast(Ritems4.Items(VSL1).FindControl("txtManufbind"), HtmlInputText).Value
-                        rs("DOC_NAME") = DirectCast(Ritems4.Items(VSL1).FindControl("txtdocnamebind"), HtmlInputText).Value
-                        rs("Value") = DirectCast(Ritems4.Items(VSL1).FindControl("TxtValuebind"), HtmlInputText).Value
-                        rs("Free_qty") = DirectCast(Ritems4.Items(VSL1).FindControl("TxtFQtybind"), HtmlInputText).Value
-                        rs("Itn_Prate") = DirectCast(Ritems4.Items(VSL1).FindControl("TxtRatebind"), HtmlInputText).Value
-                        rs("saleqty") = DirectCast(Ritems4.Items(VSL1).FindControl("TxtSalesbind"), HtmlInputText).Value
-                        rs("DO_CODE") = DirectCast(Ritems4.Items(VSL1).FindControl("hiddocode"), HtmlInputHidden).Value
-                        rs("INC_SLNO") = DirectCast(Ritems4.Items(VSL1).FindControl("txtindnobind"), HtmlInputText).Value
+                        rs("Quantity") = DirectCast(RptAddItems.Items(VSL1).FindControl("TxtQtybind"), HtmlInputText).Value
+                        rs("store_stk") = DirectCast(RptAddItems.Items(VSL1).FindControl("txtstrstockbind"), HtmlInputText).Value
+                        rs("Loc_stock") = DirectCast(RptAddItems.Items(VSL1).FindControl("txtlocstockbind"), HtmlInputText).Value
+                        rs("Unit") = DirectCast(RptAddItems.Items(VSL1).FindControl("txtUnitbind"), HtmlInputText).Value
+                        rs("Supplier") = DirectCast(RptAddItems.Items(VSL1).FindControl("txtSupplierbind"), HtmlInputText).Value
+                        rs("Saved") = DirectCast(RptAddItems.Items(VSL1).FindControl("HidSaved"), HtmlInputHidden).Value
+                        rs("ITN_SLNO") = DirectCast(RptAddItems.Items(VSL1).FindControl("hidItnSlno"), HtmlInputHidden).Value
+                        rs("ITN_STRIP") = DirectCast(RptAddItems.Items(VSL1).FindControl("hiditnstrip"), HtmlInputHidden).Value
+                        rs("countnos") = DirectCast(RptAddItems.Items(VSL1).FindControl("hdncountbind"), HtmlInputHidden).Value
+                        rs("INC_MARK") = DirectCast(RptAddItems.Items(VSL1).FindControl("hdnincmarksbind"), HtmlInputHidden).Value
+                        rs("CMC_DESC") = DirectCast(RptAddItems.Items(VSL1).FindControl("txtCombbind"), HtmlInputText).Value
+                        rs("MFC_DESC") = DirectCast(RptAddItems.Items(VSL1).FindControl("txtManufbind"), HtmlInputText).Value
+                        rs("DOC_NAME") = DirectCast(RptAddItems.Items(VSL1).FindControl("txtdocnamebind"), HtmlInputText).Value
+                        rs("Value") = DirectCast(RptAddItems.Items(VSL1).FindControl("TxtValuebind"), HtmlInputText).Value
+                        rs("Free_qty") = DirectCast(RptAddItems.Items(VSL1).FindControl("TxtFQtybind"), HtmlInputText).Value
+                        rs("Itn_Prate") = DirectCast(RptAddItems.Items(VSL1).FindControl("TxtRatebind"), HtmlInputText).Value
+                        rs("saleqty") = DirectCast(RptAddItems.Items(VSL1).FindControl("TxtSalesbind"), HtmlInputText).Value
+                        rs("DO_CODE") = DirectCast(RptAddItems.Items(VSL1).FindControl("hiddocode"), HtmlInputHidden).Value
+                        rs("INC_SLNO") = DirectCast(RptAddItems.Items(VSL1).FindControl("txtindnobind"), HtmlInputText).Value
 
-                        rs("Saved") = DirectCast(Ritems4.Items(VSL1).FindControl("HidSaved"), HtmlInputHidden).Value
-                        rs("IN_NO") = DirectCast(Ritems4.Items(VSL1).FindControl("hdnindnosbind"), HtmlInputText).Value
+                        rs("Saved") = DirectCast(RptAddItems.Items(VSL1).FindControl("HidSaved"), HtmlInputHidden).Value
+                        rs("IN_NO") = DirectCast(RptAddItems.Items(VSL1).FindControl("hdnindnosbind"), HtmlInputText).Value
 
-                        If e.CommandArgument = DirectCast(Ritems4.Items(VSL1).FindControl("slnohidden"), HtmlInputHidden).Value Then
+                        If e.CommandArgument = DirectCast(RptAddItems.Items(VSL1).FindControl("slnohidden"), HtmlInputHidden).Value Then
                             rs("Removed") = 1
                         Else
-                            rs("Removed") = DirectCast(Ritems4.Items(VSL1).FindControl("hidRemoved"), HtmlInputHidden).Value
+                            rs("Removed") = DirectCast(RptAddItems.Items(VSL1).FindControl("hidRemoved"), HtmlInputHidden).Value
                         End If
-                        If DirectCast(Ritems4.Items(VSL1).FindControl("hidRemoved"), HtmlInputHidden).Value <> "1" Then
+                        If DirectCast(RptAddItems.Items(VSL1).FindControl("hidRemoved"), HtmlInputHidden).Value <> "1" Then
                             SlCount += 1
                         Else
                             SlCount = SlCount - 1
@@ -611,7 +602,6 @@ Public Class PharmacyStore_IndentAuthorization2
                         rs("VSl") = SlCount
                         Dt.Rows.Add(rs)
                     Next
-                    Ritems4 = Nothing
 
                     Dt.AcceptChanges()
                     ' bind the reapeater; its new footer holds no edited line
@@ -622,41 +612,40 @@ Public Class PharmacyStore_IndentAuthorization2
 
                 Case "ClearTxt"
 
-                    Dim Ritems2 As Control = RptAddItems.Controls(RptAddItems.Controls.Count - 1).Controls(0)
+                    Dim footer As Control = RptAddItems.Controls(RptAddItems.Controls.Count - 1).Controls(0)
                     ' leave edit mode, so that OK adds the next item as a new line
                     hdnMode.Value = "0"
-                    DirectCast(Ritems2.FindControl("footerslno"), HtmlInputHidden).Value = ""
-                    DirectCast(Ritems2.FindControl("TxtItem"), HtmlInputText).Disabled = False
-                    DirectCast(Ritems2.FindControl("TxtItem"), HtmlInputText).Value = ""
-                    DirectCast(Ritems2.FindControl("TxtItemhidden"), HtmlInputHidden).Value = ""
+                    DirectCast(footer.FindControl("footerslno"), HtmlInputHidden).Value = ""
+                    DirectCast(footer.FindControl("TxtItem"), HtmlInputText).Disabled = False
+                    DirectCast(footer.FindControl("TxtItem"), HtmlInputText).Value = ""
+                    DirectCast(footer.FindControl("TxtItemhidden"), HtmlInputHidden).Value = ""
 
-                    DirectCast(Ritems2.FindControl("txtSupplierhidden"), HtmlInputHidden).Value = ""
+                    DirectCast(footer.FindControl("txtSupplierhidden"), HtmlInputHidden).Value = ""
 
-                    DirectCast(Ritems2.FindControl("TxtQty"), HtmlInputText).Value = ""
-                    DirectCast(Ritems2.FindControl("Txtlocstock"), HtmlInputText).Value = ""
-                    DirectCast(Ritems2.FindControl("Txtstrstock"), HtmlInputText).Value = ""
-                    DirectCast(Ritems2.FindControl("txtUnit"), HtmlInputText).Value = ""
-                    DirectCast(Ritems2.FindControl("txtSupplier"), HtmlInputText).Value = ""
-
-
-                    DirectCast(Ritems2.FindControl("hidItnSlno"), HtmlInputHidden).Value = ""
-                    DirectCast(Ritems2.FindControl("hiditnstrip"), HtmlInputHidden).Value = ""
-                    DirectCast(Ritems2.FindControl("hdncount"), HtmlInputHidden).Value = ""
-                    DirectCast(Ritems2.FindControl("hdnincmarks"), HtmlInputHidden).Value = ""
-                    DirectCast(Ritems2.FindControl("txtComb"), HtmlInputText).Value = ""
-                    DirectCast(Ritems2.FindControl("txtManuf"), HtmlInputText).Value = ""
-                    DirectCast(Ritems2.FindControl("txtdocname"), HtmlInputText).Value = ""
-                    DirectCast(Ritems2.FindControl("TxtValue"), HtmlInputText).Value = ""
-                    DirectCast(Ritems2.FindControl("TxtFQty"), HtmlInputText).Value = ""
-                    DirectCast(Ritems2.FindControl("TxtRate"), HtmlInputText).Value = ""
-                    DirectCast(Ritems2.FindControl("TxtSales"), HtmlInputText).Value = ""
-                    DirectCast(Ritems2.FindControl("txtindno"), HtmlInputText).Value = ""
-                    DirectCast(Ritems2.FindControl("txtindno"), HtmlInputText).Value = ""
+                    DirectCast(footer.FindControl("TxtQty"), HtmlInputText).Value = ""
+                    DirectCast(footer.FindControl("Txtlocstock"), HtmlInputText).Value = ""
+                    DirectCast(footer.FindControl("Txtstrstock"), HtmlInputText).Value = ""
+                    DirectCast(footer.FindControl("txtUnit"), HtmlInputText).Value = ""
+                    DirectCast(footer.FindControl("txtSupplier"), HtmlInputText).Value = ""
 
 
-                    DirectCast(Ritems2.FindControl("hdnindnos"), HtmlInputText).Value = ""
+                    DirectCast(footer.FindControl("hidItnSlno"), HtmlInputHidden).Value = ""
+                    DirectCast(footer.FindControl("hiditnstrip"), HtmlInputHidden).Value = ""
+                    DirectCast(footer.FindControl("hdncount"), HtmlInputHidden).Value = ""
+                    DirectCast(footer.FindControl("hdnincmarks"), HtmlInputHidden).Value = ""
+                    DirectCast(footer.FindControl("txtComb"), HtmlInputText).Value = ""
+                    DirectCast(footer.FindControl("txtManuf"), HtmlInputText).Value = ""
+                    DirectCast(footer.FindControl("txtdocname"), HtmlInputText).Value = ""
+                    DirectCast(footer.FindControl("TxtValue"), HtmlInputText).Value = ""
+                    DirectCast(footer.FindControl("TxtFQty"), HtmlInputText).Value = ""
+                    DirectCast(footer.FindControl("TxtRate"), HtmlInputText).Value = ""
+                    DirectCast(footer.FindControl("TxtSales"), HtmlInputText).Value = ""
+                    DirectCast(footer.FindControl("txtindno"), HtmlInputText).Value = ""
+                    DirectCast(footer.FindControl("txtindno"), HtmlInputText).Value = ""
+
+
+                    DirectCast(footer.FindControl("hdnindnos"), HtmlInputText).Value = ""
                     disabletext()
-                    Ritems2 = Nothing
 
             End Select
 
@@ -759,17 +748,15 @@ Public Class PharmacyStore_IndentAuthorization2
     Private Sub disabletext()
 
 
-        Dim Ritems1 As Control = RptAddItems.Controls(RptAddItems.Controls.Count - 1).Controls(0)
+        Dim footer As Control = RptAddItems.Controls(RptAddItems.Controls.Count - 1).Controls(0)
         ' OK stays for adding a line while a pending indent's lines are shown.
-        DirectCast(Ritems1.FindControl("imgAdd"), Image).Visible = (hdnindno.Value <> "" And hdnmark.Value <> "Y")
+        DirectCast(footer.FindControl("imgAdd"), Image).Visible = (hdnindno.Value <> "" And hdnmark.Value <> "Y")
 
-        Ritems1 = Nothing
     End Sub
     Private Sub enabletext()
-        Dim Ritems1 As Control = RptAddItems.Controls(RptAddItems.Controls.Count - 1).Controls(0)
-        DirectCast(Ritems1.FindControl("imgAdd"), Image).Visible = True
+        Dim footer As Control = RptAddItems.Controls(RptAddItems.Controls.Count - 1).Controls(0)
+        DirectCast(footer.FindControl("imgAdd"), Image).Visible = True
 
-        Ritems1 = Nothing
     End Sub
 
     Protected Sub RptAddItems_ItemDataBound(sender As Object, e As System.Web.UI.WebControls.RepeaterItemEventArgs) Handles RptAddItems.ItemDataBound
